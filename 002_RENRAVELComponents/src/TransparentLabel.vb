@@ -3,14 +3,18 @@
 ''' </summary>
 Public Class TransparentLabel
     Inherits Label
-    Private Const WS_EX_TRANSPARENT As Integer = &H20
-    Protected Overrides ReadOnly Property CreateParams() As CreateParams
-        Get
-            Dim cp As CreateParams = MyBase.CreateParams
-            cp.ExStyle = cp.ExStyle Or WS_EX_TRANSPARENT
-            Return cp
-        End Get
-    End Property
-    Protected Overrides Sub OnPaintBackground(ByVal pevent As PaintEventArgs)
+    Public Sub New()
+        SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        MyBase.BackColor = Color.Transparent
     End Sub
+    ''' <summary>
+    ''' The assigned value is discarded, so BackColor always stays Transparent.
+    ''' </summary>
+    Public Overrides Property BackColor() As Color
+        Get
+            Return MyBase.BackColor
+        End Get
+        Set(ByVal Value As Color)
+        End Set
+    End Property
 End Class
