@@ -23,6 +23,7 @@ Public Class ScrollSelector
     Private m_NewPanelIndex As Integer = 0
     Private m_DirectionUp As Boolean = False
 
+    Private m_AnimationInterval As Integer = 5
     Private m_AnimationStep As Integer = 2
     Private m_Animating As Boolean = False
 
@@ -33,6 +34,7 @@ Public Class ScrollSelector
 
     Public Sub New()
         MyBase.New()
+        LicenseManager.Validate(GetType(ScrollSelector), Me)
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -98,13 +100,15 @@ Public Class ScrollSelector
 
     <Description("The 'speed'/interval for the animation. 0 = instantaneous change."), Bindable(True), DefaultValue(5), Category("Behavior")> Public Property AnimationInterval() As Integer
         Get
-            Return tmrAnimate.Interval
+            Return m_AnimationInterval
         End Get
         Set(ByVal Value As Integer)
 
             If Value < 0 Then Throw New IndexOutOfRangeException
 
-            tmrAnimate.Interval = Value
+            ' The Timer takes no interval of 0; ChangePanel then switches without it.
+            m_AnimationInterval = Value
+            If Value > 0 Then tmrAnimate.Interval = Value
         End Set
     End Property
 
@@ -374,7 +378,7 @@ Public Class ScrollSelector
     Private Sub ChangePanel(ByVal oldPanel As Integer, ByVal newPanel As Integer, ByVal up As Boolean)
 
         ' An interval of 0 switches at once without animating.
-        If tmrAnimate.Interval = 0 Then
+        If m_AnimationInterval = 0 Then
             m_SelectedPanelIndex = newPanel
             Me.UpdatePanels()
             Exit Sub
