@@ -59,6 +59,17 @@ Public Class ScrollSelectorTests
     End Sub
 
     <Fact>
+    Sub AnimationIntervalZeroSwitchesAtOnce()
+        Dim sel As ScrollSelector = NewSelector(2)
+        Using Host(sel)
+            sel.AnimationInterval = 0
+            sel.ScrollUp()
+            Assert.Equal(1, sel.SelectedIndex)
+            Assert.Equal("1", VisiblePanels(sel))
+        End Using
+    End Sub
+
+    <Fact>
     Sub AddAndRemoveLayTheSelectorOutAgainAndTheIndexIsClamped()
         Dim sel As ScrollSelector = NewSelector(2)
         Using Host(sel)
