@@ -70,7 +70,7 @@ Public Class ScrollSelectorTests
     End Sub
 
     <Fact>
-    Sub AddAndRemoveLayTheSelectorOutAgainAndTheIndexIsClamped()
+    Sub AddRemoveAndReplaceLayTheSelectorOutAgainAndTheIndexIsClamped()
         Dim sel As ScrollSelector = NewSelector(2)
         Using Host(sel)
             sel.SelectedIndex = 10
@@ -86,10 +86,31 @@ Public Class ScrollSelectorTests
 
             Assert.Throws(Of IndexOutOfRangeException)(Sub() sel.Panels.Remove(3))
             Assert.Throws(Of IndexOutOfRangeException)(Sub() sel.Panels.Remove(-1))
+            Dim removed As ScrollPanel = sel.Panels(0)
             sel.Panels.Remove(0)
+            Assert.Null(removed.Parent)
             Assert.Equal(1, sel.SelectedIndex)
             Assert.Equal("Added", sel.lblHeader.Text)
             Assert.False(sel.btnUp.Enabled)
+
+            ' Assigning Panels shows no dialog; a Timer closes any that opens and counts it.
+            Dim fresh As New ScrollPanelCollection
+            fresh.Add(New ScrollPanel With {.Text = "Fresh"})
+            Dim dialogs As Integer = 0
+            Using watch As New Timer With {.Interval = 50}
+                AddHandler watch.Tick,
+                    Sub()
+                        For Each f As Form In Application.OpenForms
+                            If f IsNot sel.ParentForm AndAlso f.Visible Then dialogs += 1 : f.Close() : Exit For
+                        Next
+                    End Sub
+                watch.Start()
+                sel.Panels = fresh
+            End Using
+            Assert.Equal(0, dialogs)
+            Assert.Null(added.Parent)
+            Assert.Same(sel, fresh(0).Parent)
+            Assert.Equal("Fresh", sel.lblHeader.Text)
         End Using
     End Sub
 

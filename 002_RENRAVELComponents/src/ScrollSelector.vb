@@ -50,8 +50,6 @@ Public Class ScrollSelector
         Set(ByVal Value As ScrollPanelCollection)
             m_Panels = Value
 
-            MsgBox("Her")
-
             Me.UpdatePanels()
         End Set
     End Property
@@ -282,6 +280,12 @@ Public Class ScrollSelector
         ' out would snap the moving panels back to rest. The tick that ends the slide clears the
         ' flag first so this pass does run.
         If m_Animating Then Exit Sub
+
+        ' Panels that were removed, or belong to a replaced collection, leave this control's
+        ' Controls.
+        For Each cont As Control In New ArrayList(Me.Controls)
+            If TypeOf cont Is ScrollPanel AndAlso Not CType(m_Panels, IList).Contains(cont) Then Me.Controls.Remove(cont)
+        Next
 
         ' With no panels both buttons are disabled and the index is reset. The header text is left
         ' as it was.
