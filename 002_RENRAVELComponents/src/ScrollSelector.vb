@@ -435,23 +435,27 @@ Public Class ScrollSelector
         Dim panel As ScrollPanel
         Dim cont As Control
 
+        ' The top UpdatePanels gives a panel: below a visible top header, else 0.
+        Dim restTop As Integer = 0
+        If lblHeader.Visible And m_HeaderAlign = ScrollHeaderAlignment.Top Then restTop = lblHeader.Height
+
         If m_DirectionUp Then
             m_OldPanel.Top -= m_AnimationStep
             m_NewPanel.Top -= m_AnimationStep
 
-            ' Movement stops once the new panel reaches lblHeader.Height, clamped so an
-            ' overshooting step lands exactly there. With a header of 20, a panel of 63 and a step
-            ' of 2, the new panel starts at 83 and stops on tick 32, when 19 is clamped to 20.
-            If m_NewPanel.Top <= lblHeader.Height Then
-                m_NewPanel.Top = lblHeader.Height
+            ' Movement stops once the new panel reaches restTop, clamped so an overshooting step
+            ' lands exactly there. With a header of 20, a panel of 63 and a step of 2, the new
+            ' panel starts at 83 and stops on tick 32, when 19 is clamped to 20.
+            If m_NewPanel.Top <= restTop Then
+                m_NewPanel.Top = restTop
                 removeTimer = True
             End If
         Else
             m_OldPanel.Top += m_AnimationStep
             m_NewPanel.Top += m_AnimationStep
 
-            If m_NewPanel.Top >= lblHeader.Height Then
-                m_NewPanel.Top = lblHeader.Height
+            If m_NewPanel.Top >= restTop Then
+                m_NewPanel.Top = restTop
                 removeTimer = True
             End If
         End If
