@@ -40,7 +40,7 @@ Public Class ScrollSelector
         InitializeComponent()
 
         tmrAnimate.Enabled = False
-        tmrAnimate.Interval = 5
+        tmrAnimate.Interval = m_AnimationInterval
     End Sub
 
     <Category("Panels"), Description("The collection of ScrollPanels."), DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> Public Property Panels() As ScrollPanelCollection
@@ -376,14 +376,14 @@ Public Class ScrollSelector
     End Sub
 
     ''' <summary>
-    ''' Starts sliding from oldPanel to newPanel. The timer moves both panels until the new one
-    ''' settles.
+    ''' Starts sliding from the panel at oldPanelIndex to the one at newPanelIndex. The timer moves
+    ''' both panels until the new one settles.
     ''' </summary>
-    Private Sub ChangePanel(ByVal oldPanel As Integer, ByVal newPanel As Integer, ByVal up As Boolean)
+    Private Sub ChangePanel(ByVal oldPanelIndex As Integer, ByVal newPanelIndex As Integer, ByVal up As Boolean)
 
         ' An interval of 0 switches at once without animating.
         If m_AnimationInterval = 0 Then
-            m_SelectedPanelIndex = newPanel
+            m_SelectedPanelIndex = newPanelIndex
             Me.UpdatePanels()
             Exit Sub
         End If
@@ -395,15 +395,15 @@ Public Class ScrollSelector
         btnUp.Enabled = False
         btnDown.Enabled = False
 
-        m_NewPanelIndex = newPanel
-        m_NewPanel = m_Panels(newPanel)
+        m_NewPanelIndex = newPanelIndex
+        m_NewPanel = m_Panels(newPanelIndex)
 
         ' Anchor and Dock are cleared so that layout does not override the Top values set by the
         ' animation.
         m_NewPanel.Anchor = AnchorStyles.None
         m_NewPanel.Dock = DockStyle.None
 
-        m_OldPanel = m_Panels(oldPanel)
+        m_OldPanel = m_Panels(oldPanelIndex)
 
         m_OldPanel.Anchor = AnchorStyles.None
         m_OldPanel.Dock = DockStyle.None
