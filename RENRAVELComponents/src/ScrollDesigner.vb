@@ -35,7 +35,7 @@ Public Class ScrollDesigner
                     Dim UpClick, DnClick As Boolean
                     UpClick = False
                     DnClick = False
-                    With Me.Control.PointToClient(New Point(MousePos.X, MousePos.Y))
+                    With Me.Control.PointToClient(MousePos)
                         ' The button strip is the rightmost pnlButtons.Width pixels of the
                         ' selector.
                         If .X > Sel.Width - Sel.pnlButtons.Width And .X < Sel.Width Then
