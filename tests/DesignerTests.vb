@@ -15,15 +15,15 @@ Public Class DesignerTests
     <Fact>
     Sub PressesOnTheButtonStripScrollTheSelector()
         Using surface As New DesignSurface(GetType(Form))
-            Dim designers As IDesignerHost = CType(surface.GetService(GetType(IDesignerHost)), IDesignerHost)
-            Dim sel As ScrollSelector = CType(designers.CreateComponent(GetType(ScrollSelector)), ScrollSelector)
+            Dim designerHost As IDesignerHost = CType(surface.GetService(GetType(IDesignerHost)), IDesignerHost)
+            Dim sel As ScrollSelector = CType(designerHost.CreateComponent(GetType(ScrollSelector)), ScrollSelector)
             For i As Integer = 1 To 3
-                sel.Panels.Add(CType(designers.CreateComponent(GetType(ScrollPanel)), ScrollPanel))
+                sel.Panels.Add(CType(designerHost.CreateComponent(GetType(ScrollPanel)), ScrollPanel))
             Next
             sel.AnimationInterval = 0
-            CType(designers.RootComponent, Form).Controls.Add(sel)
+            CType(designerHost.RootComponent, Form).Controls.Add(sel)
             Using Host(CType(surface.View, Control))
-                Assert.IsType(Of ScrollDesigner)(designers.GetDesigner(sel))
+                Assert.IsType(Of ScrollDesigner)(designerHost.GetDesigner(sel))
                 Dim x As Integer = sel.Width - sel.pnlButtons.Width \ 2
                 Dim header As Integer = sel.lblHeader.Height
                 Dim half As Integer = sel.pnlButtons2.Height \ 2
